@@ -14,7 +14,7 @@ Public Class Form1
 #End Region
     Private Const Ttl As String = "ObvoRo V0.7.03"
     Private Const XmlFile As String = "MyDt.xml"
-    Private Const InitFle As String = "ObvoRo.int"
+    Friend Const InitFle As String = "ObvoRo.int"
     Private DS As New DataSet
     Private Dt As DataTable
     ''' <summary>
@@ -57,6 +57,10 @@ Public Class Form1
         Dt.Columns.Add(New DataColumn("Title", GetType(String)))
         Dt.Columns.Add(New DataColumn("SvTime", GetType(DateAndTime)))
         Dt.Columns.Add(New DataColumn("Path", GetType(String)))
+        ' The grid starts bound to the empty table: under Mono an unbound DataGrid fails when it
+        ' loses the focus.
+        DataGrid1.DataSource = Dt.DefaultView
+        Call DataGridStyle()
 
         ' ReadXml builds its own table from the file, so the columns defined above are used only
         ' when no data file exists yet.
