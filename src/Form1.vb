@@ -55,7 +55,7 @@ Public Class Form1
         Dt.TableName = "Table1"
         Dt.Columns.Add(New DataColumn("fName", GetType(String)))
         Dt.Columns.Add(New DataColumn("Title", GetType(String)))
-        Dt.Columns.Add(New DataColumn("SvTime", GetType(DateAndTime)))
+        Dt.Columns.Add(New DataColumn("SvTime", GetType(String)))
         Dt.Columns.Add(New DataColumn("Path", GetType(String)))
         ' The grid starts bound to the empty table: under Mono an unbound DataGrid fails when it
         ' loses the focus.
@@ -245,9 +245,11 @@ Public Class Form1
             Case DialogResult.OK
                 CurPath = FolderBrowserDialog1.SelectedPath
                 Me.Text = Ttl & CurPath
+                ' Set before the files are listed: for a saved folder it reloads MyDt.xml, which
+                ' would drop the rows GetFileName adds.
+                cmbPath.Text = CurPath
                 Call GetFileName()
 
-                cmbPath.Text = CurPath
                 Call GetCmbPath()
                 ' A newly built Dt is not yet in DS, and Save writes only DS. It is added once,
                 ' guarded by DsGet.
@@ -308,9 +310,9 @@ Public Class Form1
             dr(3) = CurPath
             Dt.Rows.Add(dr)
         Else
-            ' Only the first match is compared. When that row belongs to another folder, a row for
-            ' this folder is added with that row's description copied.
-            If (dv(0)(3) <> CurPath) Then
+            ' When this folder has no row for the name yet, one is added with the description of
+            ' the first match, which then belongs to another folder.
+            If Dt.Select(dv.RowFilter & " AND Path='" & Replace(CurPath, "'", "''") & "'").Length = 0 Then
                 Dim wFldr As String = dv(0)(1)
                 dr = Dt.NewRow()
                 dr(0) = fName

@@ -78,11 +78,20 @@ Public MustInherit Class FormTest
     ''' </summary>
     Protected Function Shown(ByVal f As Form1) As String()
         Dim dv As DataView = f.DataGrid1.DataSource
-        Dim rows As New List(Of String)
-        For Each r As DataRowView In dv
-            rows.Add(r("fName") & "|" & r("Title") & "|" & r("Path"))
-        Next
-        Return rows.ToArray()
+        Return dv.Cast(Of DataRowView)().Select(Function(r) Row(r.Row)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The rows MyDt.xml holds, as "fName|Title|Path".
+    ''' </summary>
+    Protected Function Saved() As String()
+        Dim ds As New DataSet
+        ds.ReadXml(Path.Combine(Dir, "MyDt.xml"))
+        Return ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) Row(r)).ToArray()
+    End Function
+
+    Private Function Row(ByVal r As DataRow) As String
+        Return r("fName") & "|" & r("Title") & "|" & r("Path")
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
