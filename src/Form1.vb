@@ -57,17 +57,21 @@ Public Class Form1
         Dt.Columns.Add(New DataColumn("Title", GetType(String)))
         Dt.Columns.Add(New DataColumn("SvTime", GetType(String)))
         Dt.Columns.Add(New DataColumn("Path", GetType(String)))
+        ' Rows come only from the folder's files: the grid offers no blank row to type into.
+        Dt.DefaultView.AllowNew = False
         ' The grid starts bound to the empty table: under Mono an unbound DataGrid fails when it
         ' loses the focus.
         DataGrid1.DataSource = Dt.DefaultView
         Call DataGridStyle()
 
         ' ReadXml builds its own table from the file, so the columns defined above are used only
-        ' when no data file exists yet.
+        ' when no data file exists yet, or when it holds no table because nothing was saved in it.
         If Dir(XmlFile) <> "" Then
             DS.ReadXml(XmlFile)
+            If DS.Tables.Count = 0 Then Exit Sub
             DsGet = True
             Dt = DS.Tables(0)
+            Dt.DefaultView.AllowNew = False
 
             Call GetCmbPath()
             Select Case CurPath
@@ -153,6 +157,8 @@ Public Class Form1
 
         cm = Me.BindingContext(DataGrid1.DataSource, DataGrid1.DataMember)
         dv = cm.List
+        ' A folder with no files shows no row to run.
+        If cm.Position < 0 Then Exit Sub
         dr = dv.Item(cm.Position).Row
 
         ' The path is built from CurPath, not the row's Path column, so CurPath must be the folder
@@ -206,6 +212,7 @@ Public Class Form1
         ' the revert-to-saved action.
         DS.Clear()
         DS.ReadXml(XmlFile)
+        If DS.Tables.Count = 0 Then Exit Sub
         DsGet = True
         Dt = DS.Tables(0)
         dv = Dt.DefaultView
@@ -255,6 +262,7 @@ Public Class Form1
                 ' guarded by DsGet.
                 If Not (DsGet) Then
                     DS.Tables.Add(Dt)
+                    Dt.DefaultView.AllowNew = False
                     DsGet = True
                 End If
 
@@ -421,24 +429,25 @@ Public Class Form1
         ln = ""
         Do Until EOF(fNo)
             ln = LineInput(fNo)
-            ' Text after a single quote is treated as a comment and dropped.
-            If InStr(ln, "'") Then
+            ' Text after a single quote is treated as a comment and dropped, except on an
+            ' InitialFolder line, whose folder name may hold one.
+            If InStr(ln, "'") > 0 And InStr(UCase(Split(ln, "'")(0)), UCase("InitialFolder")) = 0 Then
                 ln = Split(ln, "'")(0)
             End If
 
             If ln <> "" Then
                 ' The key may appear anywhere in the line, in any case. The value is the text
-                ' after the first "=".
+                ' after the first "="; a width that is not a number keeps its default.
                 If InStr(UCase(ln), UCase("InitialFolder")) Then
                     CurPath = Trim(Split(ln, "=")(1))
                 ElseIf InStr(ln, "ﾌｧｲﾙ名.Width") Then
-                    fNameLen = CInt(Trim(Split(ln, "=")(1)))
+                    If IsNumeric(Split(ln, "=")(1)) Then fNameLen = CInt(Trim(Split(ln, "=")(1)))
                 ElseIf InStr(ln, "説明.Width") Then
-                    TitleLen = CInt(Trim(Split(ln, "=")(1)))
+                    If IsNumeric(Split(ln, "=")(1)) Then TitleLen = CInt(Trim(Split(ln, "=")(1)))
                 ElseIf InStr(ln, "作成日時.Width") Then
-                    SvTimeLen = CInt(Trim(Split(ln, "=")(1)))
+                    If IsNumeric(Split(ln, "=")(1)) Then SvTimeLen = CInt(Trim(Split(ln, "=")(1)))
                 ElseIf InStr(ln, "Pass.Width") Then
-                    PathLen = CInt(Trim(Split(ln, "=")(1)))
+                    If IsNumeric(Split(ln, "=")(1)) Then PathLen = CInt(Trim(Split(ln, "=")(1)))
                 End If
             End If
         Loop

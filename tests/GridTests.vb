@@ -88,11 +88,30 @@ Public Class GridTests
     <Fact>
     Public Sub ExecRunsTheSelectedFile()
         Dim a As String = MakeFolder("A")
-        Dim ran As String = MakeRunner(a)
         Dim f As Form1 = Start()
+        ' Fault: in a folder with no files, Run stopped the program.
+        OpenFolder(f, a)
+        f.btnExec.PerformClick()
+
+        Dim ran As String = MakeRunner(a)
         OpenFolder(f, a)
         f.btnExec.PerformClick()
         AssertRan(ran)
+    End Sub
+
+    ' Fault: a note typed into the blank row below the last was saved with no file or folder,
+    ' and every later start stopped on it.
+    <Fact>
+    Public Sub NoBlankRowToTypeInto()
+        Dim a As String = MakeFolder("A", "a.txt")
+        Dim f As Form1 = Start()
+        OpenFolder(f, a)
+        ' The user clicks the 説明 cell below the last row and types.
+        f.DataGrid1.CurrentCell = New DataGridCell(1, 1)
+        f.DataGrid1(f.DataGrid1.CurrentCell.RowNumber, 1) = "memo"
+        f.BindingContext(f.DataGrid1.DataSource).EndCurrentEdit()
+        f.Save()
+        Assert.Equal({"a.txt|memo|" & a}, Saved())
     End Sub
 
     ' Fault: the first open, with no MyDt.xml yet, stopped with a column type mismatch.

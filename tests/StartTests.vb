@@ -19,6 +19,29 @@ Public Class StartTests
         Assert.Equal({"a.txt|in A|/data/A"}, Shown(f))
     End Sub
 
+    ' Fault: a save before any folder was opened left a file with no table, and the next start,
+    ' or 戻す with a folder typed into the list, stopped on it.
+    <Fact>
+    Public Sub StartAfterSavingNothing()
+        Start().mnuSave.PerformClick()
+        Dim f As Form1 = Start()
+        Dim a As String = MakeFolder("A", "a.txt")
+        f.cmbPath.Text = a
+        f.btnOpen.PerformClick()
+        OpenFolder(f, a)
+        f.Save()
+        Assert.Equal({"a.txt||" & a}, Saved())
+    End Sub
+
+    ' Fault: a width that is not a number stopped the start.
+    <Fact>
+    Public Sub StartKeepsTheDefaultForAWidthThatIsNotANumber()
+        File.WriteAllText("ObvoRo.int", "説明.Width = wide" & vbCrLf & "ﾌｧｲﾙ名.Width = 200" & vbCrLf)
+        Dim f As Form1 = Start()
+        Assert.Equal(350, f.DataGrid1.TableStyles(0).GridColumnStyles("Title").Width)
+        Assert.Equal(200, f.DataGrid1.TableStyles(0).GridColumnStyles("fName").Width)
+    End Sub
+
     <Fact>
     Public Sub SettingsEditorShowsAndSavesObvoRoInt()
         WriteData({"a.txt", "", "2026/12/01 10:00:00", "/data/A"})
