@@ -14,7 +14,7 @@ Public Class Form1
 #End Region
     Private Const Ttl As String = "ObvoRo V0.7.03"
     Private Const XmlFile As String = "MyDt.xml"
-    Friend Const InitFle As String = "ObvoRo.int"
+    Friend Const InitFile As String = "ObvoRo.int"
     Private DS As New DataSet
     Private Dt As DataTable
     ''' <summary>
@@ -397,7 +397,7 @@ Public Class Form1
     Public Sub ConfigEdit()
         ' A default settings file is written before the editor opens, so it always has a file to
         ' show.
-        If Dir(InitFle) = "" Then
+        If Dir(InitFile) = "" Then
             Call SetConfig()
         End If
 
@@ -408,7 +408,7 @@ Public Class Form1
 
     Public Sub SetConfig()
         Dim fNo As Integer = FreeFile()
-        FileOpen(fNo, InitFle, OpenMode.Output)
+        FileOpen(fNo, InitFile, OpenMode.Output)
         ' With no folder selected, C:\ is written as the initial folder.
         PrintLine(fNo, "InitialFolder  = " & IIf(cmbPath.Text = "", "C:\", cmbPath.Text))
         PrintLine(fNo, "ﾌｧｲﾙ名.Width   = " & fNameLen)
@@ -419,13 +419,13 @@ Public Class Form1
     End Sub
 
     Public Sub GetConfig()
-        If Dir(InitFle) = "" Then
+        If Dir(InitFile) = "" Then
             Call SetConfig()
         End If
 
         Dim ln As String
         Dim fNo As Integer = FreeFile()
-        FileOpen(fNo, InitFle, OpenMode.Input)
+        FileOpen(fNo, InitFile, OpenMode.Input)
         ln = ""
         Do Until EOF(fNo)
             ln = LineInput(fNo)

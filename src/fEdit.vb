@@ -17,7 +17,7 @@ Public Class fEdit
         ' Read the way Form1.GetConfig reads, so the text keeps the file's encoding.
         Dim txt As String = ""
         Dim fNo As Integer = FreeFile()
-        FileOpen(fNo, Form1.InitFle, OpenMode.Input)
+        FileOpen(fNo, Form1.InitFile, OpenMode.Input)
         Do Until EOF(fNo)
             txt = txt & LineInput(fNo) & vbCrLf
         Loop
@@ -29,7 +29,7 @@ Public Class fEdit
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' The new values are read by GetConfig at the next start.
         Dim fNo As Integer = FreeFile()
-        FileOpen(fNo, Form1.InitFle, OpenMode.Output)
+        FileOpen(fNo, Form1.InitFile, OpenMode.Output)
         Print(fNo, txtConfig.Text)
         FileClose(fNo)
         Me.Close()
