@@ -163,14 +163,14 @@ Public Class Form1
 
         ' The path is built from CurPath, not the row's Path column, so CurPath must be the folder
         ' on display.
-        Dim fNamePass As String = CurPath + "\" + dr(0).ToString
-        If Dir(fNamePass) = "" Then
-            MsgBox(fNamePass & ":NotFound", MsgBoxStyle.Critical, "NotFound")
+        Dim fNamePath As String = CurPath + "\" + dr(0).ToString
+        If Dir(fNamePath) = "" Then
+            MsgBox(fNamePath & ":NotFound", MsgBoxStyle.Critical, "NotFound")
             Exit Sub
         End If
 
         Try
-            Dim form As Object = System.Diagnostics.Process.Start(fNamePass)
+            Dim form As Object = System.Diagnostics.Process.Start(fNamePath)
         Catch ex As Exception
             MsgBox("実行できませんでした(" & ex.Message & ")", MsgBoxStyle.Critical, "実行エラー")
         End Try
@@ -321,10 +321,10 @@ Public Class Form1
             ' When this folder has no row for the name yet, one is added with the description of
             ' the first match, which then belongs to another folder.
             If Dt.Select(dv.RowFilter & " AND Path='" & Replace(CurPath, "'", "''") & "'").Length = 0 Then
-                Dim wFldr As String = dv(0)(1)
+                Dim wTitle As String = dv(0)(1)
                 dr = Dt.NewRow()
                 dr(0) = fName
-                dr(1) = wFldr
+                dr(1) = wTitle
                 dr(2) = Format(FileDateTime(CurPath & "\" & fName), "yyyy/MM/dd HH:mm:ss")
                 dr(3) = CurPath
                 Dt.Rows.Add(dr)
