@@ -170,7 +170,7 @@ Public Class Form1
         End If
 
         Try
-            Dim form As Object = System.Diagnostics.Process.Start(fNamePath)
+            System.Diagnostics.Process.Start(fNamePath)
         Catch ex As Exception
             MsgBox("実行できませんでした(" & ex.Message & ")", MsgBoxStyle.Critical, "実行エラー")
         End Try
@@ -367,7 +367,6 @@ Public Class Form1
         ' view and the next row moves into index i. With rows a, b, c and a missing, b is checked
         ' at index 0 next.
         Do While i < dv.Count
-            Dim fPath As String = delPath & "\" & dv(i)(0)
             If Dir(delPath & "\" & dv(i)(0)) = "" Then
                 dv(i).Delete()
             Else
