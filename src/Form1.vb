@@ -285,25 +285,25 @@ Public Class Form1
 
     Public Sub GetFileName()
         Dim fName As String
-        Dim dr As DataRow
 
         ' Dir with no attribute argument skips subfolders and hidden or system files.
         fName = Dir(CurPath & "\*.*")
         If fName <> "" Then
-            Call AddDr(dr, fName)
+            Call AddDr(fName)
             ' Dir() with no argument continues the listing started by Dir(CurPath & "\*.*"). AddDr
             ' must not call Dir with a pattern, or the listing would restart.
             Do Until fName = ""
                 fName = Dir()
                 If fName <> "" Then
-                    Call AddDr(dr, fName)
+                    Call AddDr(fName)
                 End If
             Loop
         End If
     End Sub
 
-    Public Sub AddDr(ByVal dr As DataRow, ByVal fName As String)
+    Public Sub AddDr(ByVal fName As String)
         Dim dv As DataView = Dt.DefaultView
+        Dim dr As DataRow
 
         dv.RowFilter = ""
         ' The match is on file name alone, across every folder in the table.
